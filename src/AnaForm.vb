@@ -42,7 +42,7 @@ Public Class AnaForm
 
     Private Const RegistryKeyPath As String = "Software\ZalvoVia\GDT\Ayarlar"
 
-    Private Const GuncellemeSunucuUrl As String = "https://www.vendor.example/Yazilim/Gdt/Gdtguncellik.php"
+    Private ReadOnly GuncellemeSunucuUrl As String = If(Environment.GetEnvironmentVariable("GDT_GUNCELLEME_URL"), "https://www.vendor.example/Yazilim/Gdt/Gdtguncellik.php")
 
     ''' <summary>
     ''' DoubleBuffered is not public on DataGridView, so it is set through reflection. On any

@@ -22,6 +22,13 @@ Public Module Ortam
         End If
         SyncLock _isler
             If _arayuzThread Is Nothing Then
+                ' With no sound card, Mono's player spins a pool thread for the scan's closing
+                ' beep: ALSA's null device takes the sound instead.
+                File.WriteAllText(Path.Combine(Environment.GetEnvironmentVariable("HOME"), ".asoundrc"), "pcm.!default { type null }" & vbLf)
+                ' The silent update check of each new AnaForm asks a closed port on this machine.
+                If Environment.GetEnvironmentVariable("GDT_GUNCELLEME_URL") Is Nothing Then
+                    Environment.SetEnvironmentVariable("GDT_GUNCELLEME_URL", $"http://127.0.0.1:{BosPort()}/")
+                End If
                 _arayuzThread = New Thread(Sub()
                                                For Each [is] In _isler.GetConsumingEnumerable()
                                                    [is]()
@@ -46,6 +53,15 @@ Public Module Ortam
         If hata IsNot Nothing Then ExceptionDispatchInfo.Capture(hata).Throw()
     End Sub
 
+    ''' <summary>A loopback port that was free a moment ago.</summary>
+    Public Function BosPort() As Integer
+        Dim dinleyici As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        dinleyici.Start()
+        Dim port = CType(dinleyici.LocalEndpoint, Net.IPEndPoint).Port
+        dinleyici.Stop()
+        Return port
+    End Function
+
     Public Sub Bekle(kosul As Func(Of Boolean), Optional saniye As Integer = 30)
         Dim sure = Stopwatch.StartNew()
         While Not kosul()
@@ -61,12 +77,36 @@ Public Module Ortam
     End Sub
 
     ''' <summary>A fresh AnaForm as My.Forms' default instance, shown as the start shows it.</summary>
-    Public Function YeniAnaForm() As GDT.AnaForm
+    Public Function YeniAnaForm(Optional acilistaGuncelleme As Boolean = False) As GDT.AnaForm
+        Using anahtar = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\ZalvoVia\GDT\Ayarlar")
+            anahtar.SetValue("GuncellemeKontrol", If(acilistaGuncelleme, 1, 0))
+        End Using
         GDT.My.MyProject.Forms.AnaForm = Nothing
         Dim form = GDT.My.MyProject.Forms.AnaForm
         form.Show()
         Application.DoEvents()
         Return form
+    End Function
+
+    ''' <summary>Options for a scan of /gd alone, or with Temp.</summary>
+    Public Sub AyarlariHazirla(Optional temp As Boolean = False, Optional hizli As Boolean = False, Optional geriDonusum As Boolean = False)
+        Dim ayarlar = GDT.My.MyProject.Forms.Ayarlar
+        ayarlar.ChxBxSclnSrclr.Items.Clear()
+        ayarlar.ChxBxSclnSrclr.SetItemChecked(ayarlar.ChxBxSclnSrclr.Items.Add(DenemeSurucusu.Kok & "   (x)"), True)
+        ayarlar.ChxBxTemp.Checked = temp
+        ayarlar.ChxBxHizliTara.Checked = hizli
+        ayarlar.ChxBxGeriDonusume.Checked = geriDonusum
+    End Sub
+
+    Public Sub Tara(form As GDT.AnaForm)
+        form.Menu_Tara.PerformClick()
+        Bekle(Function() form.Menu_Tara.Enabled)
+    End Sub
+
+    ''' <summary>Full paths of the grid's rows.</summary>
+    Public Function Listelenenler(form As GDT.AnaForm) As List(Of String)
+        Return form.Liste.Rows.Cast(Of DataGridViewRow)().
+            Select(Function(satir) Path.Combine(satir.Cells(0).Value.ToString(), satir.Cells(1).Value.ToString())).ToList()
     End Function
 
     Public Sub TusBas(form As GDT.AnaForm, tus As Keys)
@@ -110,5 +150,30 @@ Public Class DiyalogCevaplayici
 
     Public Sub Dispose() Implements IDisposable.Dispose
         _zamanlayici.Dispose()
+    End Sub
+End Class
+
+''' <summary>
+''' The folder /gd, made for a test and removed after it: a checked item "/gd   (x)" in Ayarlar
+''' makes a scan walk it as it walks a Windows drive.
+''' </summary>
+Public Class DenemeSurucusu
+    Implements IDisposable
+    Public Const Kok As String = "/gd"
+
+    Public Sub New()
+        If Directory.Exists(Kok) Then Directory.Delete(Kok, True)
+        Directory.CreateDirectory(Kok)
+    End Sub
+
+    Public Function Dosya(yol As String, Optional boyut As Integer = 1) As String
+        Dim tamYol = Path.Combine(Kok, yol)
+        Directory.CreateDirectory(Path.GetDirectoryName(tamYol))
+        File.WriteAllBytes(tamYol, New Byte(boyut - 1) {})
+        Return tamYol
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(Kok, True)
     End Sub
 End Class
