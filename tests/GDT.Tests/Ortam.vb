@@ -49,7 +49,7 @@ Public Module Ortam
                            bitti.Set()
                        End Try
                    End Sub)
-        If Not bitti.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("Test bitmedi.")
+        If Not bitti.Wait(TimeSpan.FromSeconds(90)) Then Throw New TimeoutException("Test bitmedi.")
         If hata IsNot Nothing Then ExceptionDispatchInfo.Capture(hata).Throw()
     End Sub
 
@@ -130,6 +130,7 @@ Public Class DiyalogCevaplayici
     Private WithEvents _zamanlayici As New System.Windows.Forms.Timer With {.Interval = 50}
     Private ReadOnly _cevap As DialogResult
     Private ReadOnly _bakis As Action(Of Form)
+    Private ReadOnly _yanitlananlar As New HashSet(Of Form)
     Public ReadOnly Metinler As New List(Of String)
 
     Public Sub New(cevap As DialogResult, Optional bakis As Action(Of Form) = Nothing)
@@ -139,12 +140,15 @@ Public Class DiyalogCevaplayici
     End Sub
 
     Private Sub _zamanlayici_Tick(sender As Object, e As EventArgs) Handles _zamanlayici.Tick
-        For Each form In Application.OpenForms.Cast(Of Form)().ToList()
-            If form.Modal AndAlso form.Visible AndAlso form.DialogResult = DialogResult.None Then
-                Metinler.Add(DiyalogMetni(form))
-                _bakis?.Invoke(form)
-                form.DialogResult = _cevap
-            End If
+        Dim acik = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
+        _yanitlananlar.IntersectWith(acik)
+        For Each form In acik.Except(_yanitlananlar).ToList()
+            _yanitlananlar.Add(form)
+            Metinler.Add(DiyalogMetni(form))
+            _bakis?.Invoke(form)
+            ' Mono keeps a reused dialog's last result, and only a change closes it.
+            form.DialogResult = DialogResult.None
+            form.DialogResult = _cevap
         Next
     End Sub
 
