@@ -75,6 +75,7 @@ Public Class AnaForm
         Menu_Sil.Enabled = False
         Menu_Pause.Enabled = False
         Menu_Dur.Enabled = False
+        Ayarlar.ChxBxSclnSrclr.ContextMenuStrip = SurucuGuncelle
         SuruculeriAl()
         Liste.Font = Label1.Font
         Liste.RowHeadersDefaultCellStyle.BackColor = Color.Blue
@@ -506,7 +507,7 @@ Public Class AnaForm
         Return Path.Combine(row.Cells(0).Value.ToString(), row.Cells(1).Value.ToString())
     End Function
 
-    Private Sub SuruculeriAl()
+    Private Sub SuruculeriAl() Handles SurucuListesiGuncelle.Click
         Ayarlar.ChxBxSclnSrclr.Items.Clear()
         Dim drives() As System.IO.DriveInfo
         Dim drive As System.IO.DriveInfo

@@ -13,6 +13,7 @@ Imports System.Threading
 Public Module Ortam
     Private ReadOnly _isler As New BlockingCollection(Of Action)
     Private _arayuzThread As Thread
+    Public Const AyarAnahtari As String = "Software\ZalvoVia\GDT\Ayarlar"
 
     Public Sub ArayuzdeCalistir(govde As Action)
         ' A scan takes every file in Temp and cleaning deletes them: never the machine's own.
@@ -76,11 +77,18 @@ Public Module Ortam
         Bekle(Function() sure.ElapsedMilliseconds >= milisaniye)
     End Sub
 
-    ''' <summary>A fresh AnaForm as My.Forms' default instance, shown as the start shows it.</summary>
-    Public Function YeniAnaForm(Optional acilistaGuncelleme As Boolean = False) As GDT.AnaForm
-        Using anahtar = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\ZalvoVia\GDT\Ayarlar")
-            anahtar.SetValue("GuncellemeKontrol", If(acilistaGuncelleme, 1, 0))
-        End Using
+    ''' <summary>
+    ''' A fresh AnaForm as My.Forms' default instance, shown as the start shows it. The start's
+    ''' update check is off unless asked for; Nothing leaves no stored settings (a first start).
+    ''' </summary>
+    Public Function YeniAnaForm(Optional acilistaGuncelleme As Boolean? = False) As GDT.AnaForm
+        If acilistaGuncelleme.HasValue Then
+            Using anahtar = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(AyarAnahtari)
+                anahtar.SetValue("GuncellemeKontrol", If(acilistaGuncelleme.Value, 1, 0))
+            End Using
+        Else
+            Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AyarAnahtari, False)
+        End If
         GDT.My.MyProject.Forms.AnaForm = Nothing
         Dim form = GDT.My.MyProject.Forms.AnaForm
         form.Show()
@@ -109,8 +117,9 @@ Public Module Ortam
             Select(Function(satir) Path.Combine(satir.Cells(0).Value.ToString(), satir.Cells(1).Value.ToString())).ToList()
     End Function
 
-    Public Sub TusBas(form As GDT.AnaForm, tus As Keys)
-        GetType(GDT.AnaForm).GetMethod("AnaForm_KeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).
+    ''' <summary>A key as the form's own KeyDown handler (AnaForm_KeyDown, Ayarlar_KeyDown) takes it.</summary>
+    Public Sub TusBas(form As Form, tus As Keys)
+        form.GetType().GetMethod(form.GetType().Name & "_KeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).
             Invoke(form, New Object() {form, New KeyEventArgs(tus)})
     End Sub
 
@@ -140,15 +149,22 @@ Public Class DiyalogCevaplayici
     End Sub
 
     Private Sub _zamanlayici_Tick(sender As Object, e As EventArgs) Handles _zamanlayici.Tick
-        Dim acik = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
-        _yanitlananlar.IntersectWith(acik)
-        For Each form In acik.Except(_yanitlananlar).ToList()
-            _yanitlananlar.Add(form)
-            Metinler.Add(DiyalogMetni(form))
-            _bakis?.Invoke(form)
-            ' Mono keeps a reused dialog's last result, and only a change closes it.
-            form.DialogResult = DialogResult.None
-            form.DialogResult = _cevap
+        For Each form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
+            If _yanitlananlar.Contains(form) Then
+                ' Mono keeps some answered dialogs open (About): Close ends them.
+                form.Close()
+            Else
+                _yanitlananlar.Add(form)
+                AddHandler form.FormClosed, Sub() _yanitlananlar.Remove(form)
+                Metinler.Add(DiyalogMetni(form))
+                _bakis?.Invoke(form)
+                ' Mono keeps a reused dialog's last result, and only a change closes it. None leaves
+                ' the closing to the look.
+                If _cevap <> DialogResult.None Then
+                    form.DialogResult = DialogResult.None
+                    form.DialogResult = _cevap
+                End If
+            End If
         Next
     End Sub
 
