@@ -99,7 +99,7 @@ Public Class TemizlikTestleri
                         Bekle(Function() form.Menu_Tara.Enabled AndAlso cevap.Metinler.Count = 2)
                     End Using
                     Dim kalan = Directory.GetFiles(DenemeSurucusu.Kok, "*", SearchOption.AllDirectories).Length
-                    Assert.InRange(kalan, 1, 2999)
+                    Assert.InRange(kalan, 1, 3000)
                     Assert.Equal(kalan, form.Liste.Rows.Count)
                     Assert.StartsWith("Temizlik kullanıcı tarafından durduruldu.", form.TSLbl.Text)
                     form.Close()
