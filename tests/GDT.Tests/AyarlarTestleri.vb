@@ -45,9 +45,7 @@ Public Class AyarlarTestleri
                         Assert.Single(cevap.Metinler)
                     End Using
 
-                    For i = 1 To 3000
-                        surucu.Dosya($"k{i Mod 30}/d{i}.tmp")
-                    Next
+                    surucu.CokDosya()
                     Using cevap As New DiyalogCevaplayici(DialogResult.Cancel)
                         form.Menu_Tara.PerformClick()
                         TusBas(form, Keys.S)

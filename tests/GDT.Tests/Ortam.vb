@@ -193,6 +193,14 @@ Public Class DenemeSurucusu
         Return tamYol
     End Function
 
+    ''' <summary>3,000 .tmp files in 30 folders: enough that a scan or cleaning is still running
+    ''' when the test's next step comes.</summary>
+    Public Sub CokDosya()
+        For i = 1 To 3000
+            Dosya($"k{i Mod 30}/d{i}.tmp")
+        Next
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Directory.Delete(Kok, True)
     End Sub

@@ -39,9 +39,7 @@ Public Class TaramaTestleri
         ArayuzdeCalistir(
             Sub()
                 Using surucu As New DenemeSurucusu()
-                    For i = 1 To 3000
-                        surucu.Dosya($"k{i Mod 30}/d{i}.tmp")
-                    Next
+                    surucu.CokDosya()
                     Dim form = YeniAnaForm()
                     AyarlariHazirla()
                     form.Menu_Tara.PerformClick()
@@ -62,9 +60,7 @@ Public Class TaramaTestleri
         ArayuzdeCalistir(
             Sub()
                 Using surucu As New DenemeSurucusu()
-                    For i = 1 To 3000
-                        surucu.Dosya($"k{i Mod 30}/d{i}.tmp")
-                    Next
+                    surucu.CokDosya()
                     Dim form = YeniAnaForm()
                     AyarlariHazirla()
                     form.Menu_Tara.PerformClick()

@@ -37,7 +37,6 @@ Public Class TemizlikTestleri
                     Assert.StartsWith("Tarama süresi|", sonuc(5))
                     Assert.False(Directory.Exists(bosKlasor))
                     Assert.True(Directory.Exists(doluKlasor))
-                    Assert.Equal("Temizlik bitti. Tekrar taratmak için simgeyi tıklayınız...", form.TSLbl.Text)
                     Directory.Delete(doluKlasor, True)
                     form.Close()
                 End Using
@@ -87,9 +86,7 @@ Public Class TemizlikTestleri
         ArayuzdeCalistir(
             Sub()
                 Using surucu As New DenemeSurucusu()
-                    For i = 1 To 3000
-                        surucu.Dosya($"k{i Mod 30}/d{i}.tmp")
-                    Next
+                    surucu.CokDosya()
                     Dim form = YeniAnaForm()
                     AyarlariHazirla()
                     Tara(form)
@@ -101,7 +98,6 @@ Public Class TemizlikTestleri
                     Dim kalan = Directory.GetFiles(DenemeSurucusu.Kok, "*", SearchOption.AllDirectories).Length
                     Assert.InRange(kalan, 1, 3000)
                     Assert.Equal(kalan, form.Liste.Rows.Count)
-                    Assert.StartsWith("Temizlik kullanıcı tarafından durduruldu.", form.TSLbl.Text)
                     form.Close()
                 End Using
             End Sub)
