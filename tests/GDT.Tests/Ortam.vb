@@ -16,9 +16,11 @@ Public Module Ortam
     Public Const AyarAnahtari As String = "Software\ZalvoVia\GDT\Ayarlar"
 
     Public Sub ArayuzdeCalistir(govde As Action)
-        ' A scan takes every file in Temp and cleaning deletes them: never the machine's own.
-        Dim temp = Path.GetTempPath().TrimEnd("/"c)
-        If temp = "/tmp" OrElse temp = "/var/tmp" OrElse Environment.GetEnvironmentVariable("HOME") = "/root" Then
+        ' A scan takes every file in Temp, cleaning deletes them, and HOME gets the registry and
+        ' .asoundrc: both must lie in one folder made for the run, as the README makes them.
+        Dim ortak = Path.GetDirectoryName(Path.GetTempPath().TrimEnd("/"c))
+        If ortak <> Path.GetDirectoryName(Environment.GetEnvironmentVariable("HOME").TrimEnd("/"c)) OrElse
+           ortak = "/" OrElse ortak = "/home" Then
             Throw New InvalidOperationException("TMPDIR ve HOME bu çalıştırma için açılmış klasörleri göstermeli (README).")
         End If
         SyncLock _isler
