@@ -410,6 +410,8 @@ Public Class AnaForm
         ' For example, 500 MB found and 120 MB remaining gives 380 MB deleted. Max keeps the
         ' result at 0 or above when remaining files have grown since the scan.
         Dim silinenToplamBoyut As Long = Math.Max(0, _toplamCopBoyut - kalanBoyut)
+        ' Guncelle below replaces the found total with the size left, so the report takes it here.
+        Dim bulunanToplamBoyut As Long = _toplamCopBoyut
 
         With Sonuc.BilgiListesi
             .Rows.Clear()
@@ -438,11 +440,11 @@ Public Class AnaForm
         ' The dialog is modal, so the report is written and opened only after the user closes it.
         Sonuc.ShowDialog()
         If TemizlikSonrasıRaporVerToolStripMenuItem.Checked Then
-            RaporOlusturVeAc(silinenToplamBoyut, kalanBoyut)
+            RaporOlusturVeAc(bulunanToplamBoyut, silinenToplamBoyut, kalanBoyut)
         End If
     End Sub
 
-    Private Sub RaporOlusturVeAc(silinenBoyut As Long, silinemeyenBoyut As Long)
+    Private Sub RaporOlusturVeAc(bulunanBoyut As Long, silinenBoyut As Long, silinemeyenBoyut As Long)
         Try
             ' The file name carries the time to the second. A second report within the same second
             ' overwrites the first.
@@ -455,7 +457,7 @@ Public Class AnaForm
             For Each item As String In _silineceklerListesi
                 satirlar.AppendLine(item)
             Next
-            satirlar.AppendLine($"Toplam: {_silineceklerListesi.Count} adet dosya. Toplam boyut: {BoyutYazisi(_toplamCopBoyut)}")
+            satirlar.AppendLine($"Toplam: {_silineceklerListesi.Count} adet dosya. Toplam boyut: {BoyutYazisi(bulunanBoyut)}")
             satirlar.AppendLine($"======================================================")
 
             satirlar.AppendLine("__________---: SİLİNEMEYENLER : ---__________")
@@ -1150,6 +1152,7 @@ Public Class AnaForm
         ' iteration.
         For Each satir As DataGridViewRow In Liste.SelectedRows.Cast(Of DataGridViewRow).ToList()
             _bulunanDosyalarSet.Remove(SatirTamYolGetir(satir))
+            _silineceklerListesi.Remove(SatirTamYolGetir(satir))
             Liste.Rows.Remove(satir)
         Next
         Guncelle()

@@ -76,6 +76,7 @@ Public Class TemizlikTestleri
                         Assert.InRange(satirlar.IndexOf(dosya), silinecek, silinemeyen)
                         Assert.InRange(satirlar.LastIndexOf(dosya), silinen, satirlar.Count)
                     Next
+                    Assert.Equal("Toplam: 2 adet dosya. Toplam boyut: 2 Byte", satirlar(silinemeyen - 2))
                     form.Close()
                 End Using
             End Sub)
