@@ -276,35 +276,35 @@ Public Class AnaForm
     End Sub
 
     Private Sub KuyruktakiDosyalariListeyeAktar(maksimumSatir As Integer)
-        Dim _yeniSatirlar As New List(Of DataGridViewRow)
-        Dim _sonDosyaYolu As String = String.Empty
-        Dim _fileInfo As System.IO.FileInfo = Nothing
-        Dim _eklenenSayisi As Integer = 0
+        Dim yeniSatirlar As New List(Of DataGridViewRow)
+        Dim sonDosyaYolu As String = String.Empty
+        Dim dosya As FileInfo = Nothing
+        Dim eklenenSayisi As Integer = 0
         ' The count is tested before TryDequeue so that no item is taken off the queue and then
         ' dropped once the cap is reached.
-        While _eklenenSayisi < maksimumSatir AndAlso _bulunanKuyrugu.TryDequeue(_fileInfo)
-            _eklenenSayisi += 1
-            _sonDosyaYolu = _fileInfo.FullName
+        While eklenenSayisi < maksimumSatir AndAlso _bulunanKuyrugu.TryDequeue(dosya)
+            eklenenSayisi += 1
+            sonDosyaYolu = dosya.FullName
             ' The found total is summed from the lengths captured at scan time. Guncelle later
             ' replaces it with lengths read again from disk.
-            _toplamCopBoyut += _fileInfo.Length
+            _toplamCopBoyut += dosya.Length
             Dim yeniSatir As New DataGridViewRow
             ' Cell order must match the columns: directory, name, size, date. The size is stored
             ' as a grouped text string, which is why Liste_SortCompare parses it back into a
             ' number.
             yeniSatir.CreateCells(Liste, _
-                _fileInfo.DirectoryName, _
-                _fileInfo.Name, _
-                _fileInfo.Length.ToString("N0", System.Globalization.CultureInfo.CurrentCulture), _fileInfo.LastWriteTime.ToString(System.Globalization.CultureInfo.CurrentCulture))
-            _yeniSatirlar.Add(yeniSatir)
+                dosya.DirectoryName, _
+                dosya.Name, _
+                dosya.Length.ToString("N0", System.Globalization.CultureInfo.CurrentCulture), dosya.LastWriteTime.ToString(System.Globalization.CultureInfo.CurrentCulture))
+            yeniSatirlar.Add(yeniSatir)
         End While
-        If _yeniSatirlar.Count > 0 Then
-            Liste.Rows.AddRange(_yeniSatirlar.ToArray())
+        If yeniSatirlar.Count > 0 Then
+            Liste.Rows.AddRange(yeniSatirlar.ToArray())
             Dim sonIndex As Integer = Liste.Rows.Count - 1
             Liste.ClearSelection()
             Liste.Rows(sonIndex).Selected = True
             Liste.FirstDisplayedScrollingRowIndex = sonIndex
-            TSLbl.Text = $"Bulundu: {BoyuAyarla(_sonDosyaYolu)}"
+            TSLbl.Text = $"Bulundu: {BoyuAyarla(sonDosyaYolu)}"
             Text = $"GDT {Liste.Rows.Count} dosya buldu."
             LblBilgi.Text = $"Bulunan dosya: {Liste.Rows.Count} adet Boyutu: {BoyutYazisi(_toplamCopBoyut)}"
             LblToplamBoyut.Text = BoyutYazisi(_toplamCopBoyut)
@@ -621,8 +621,8 @@ Public Class AnaForm
         Else
             ' The value is seconds per percent. For example, 60 s at 20% gives 3 s per percent, so
             ' 80 × 3 = 240 s remain, shown as "4 dk". The result is never below 1 s.
-            Dim birYuzdeDakika = gecenSaniye / Me.TSProgres.Value
-            Dim kalanSaniye = Math.Max(1, CInt((100 - Me.TSProgres.Value) * birYuzdeDakika))
+            Dim birYuzdeSaniye = gecenSaniye / Me.TSProgres.Value
+            Dim kalanSaniye = Math.Max(1, CInt((100 - Me.TSProgres.Value) * birYuzdeSaniye))
             Return $" Kalan: {SureFormatla(TimeSpan.FromSeconds(kalanSaniye))}"
         End If
     End Function
