@@ -334,8 +334,7 @@ Public Class AnaForm
         ' removes rows.
         _silineceklerListesi.Clear()
         For Each satir As DataGridViewRow In Liste.Rows
-            Dim tamYol = Path.Combine(satir.Cells(0).Value.ToString(), satir.Cells(1).Value.ToString())
-            _silineceklerListesi.Add(tamYol)
+            _silineceklerListesi.Add(SatirTamYolGetir(satir))
         Next
         ' The count is kept for the summary and the result dialog because the live counter is
         ' reset here. It is not touched at scan start, so it always holds the last completed scan.
@@ -398,8 +397,7 @@ Public Class AnaForm
         ' 0.
         Dim kalanBoyut As Long = 0
         For Each satir As DataGridViewRow In Liste.Rows
-            Dim yol As String = Path.Combine(satir.Cells(0).Value.ToString(),
-                                         satir.Cells(1).Value.ToString())
+            Dim yol = SatirTamYolGetir(satir)
             Try
                 If File.Exists(yol) Then
                     kalanBoyut += New FileInfo(yol).Length
@@ -1181,7 +1179,7 @@ Public Class AnaForm
 
     Private Sub Liste_SortCompare(sender As Object,
                                    e As DataGridViewSortCompareEventArgs) Handles Liste.SortCompare
-        If e.Column.Index = 2 Then
+        If e.Column.Index = DosyaBoyut.Index Then
             Dim boyut1 As Long = SayiYap(If(e.CellValue1?.ToString(), "0"))
             Dim boyut2 As Long = SayiYap(If(e.CellValue2?.ToString(), "0"))
             e.SortResult = boyut1.CompareTo(boyut2)
