@@ -509,10 +509,7 @@ Public Class AnaForm
 
     Private Sub SuruculeriAl() Handles SurucuListesiGuncelle.Click
         Ayarlar.ChxBxSclnSrclr.Items.Clear()
-        Dim drives() As System.IO.DriveInfo
-        Dim drive As System.IO.DriveInfo
-        drives = System.IO.DriveInfo.GetDrives()
-        For Each drive In drives
+        For Each drive As DriveInfo In DriveInfo.GetDrives()
             If drive.IsReady Then
                 ' Only ready drives with these file systems are offered, and all start checked.
                 If drive.DriveFormat = "NTFS" OrElse
@@ -802,8 +799,7 @@ Public Class AnaForm
 
             ' Each ready drive also gets its root-level System Volume Information and ProgramData
             ' excluded.
-            Dim drives As DriveInfo() = DriveInfo.GetDrives()
-            For Each drive As DriveInfo In drives
+            For Each drive As DriveInfo In DriveInfo.GetDrives()
                 If drive.IsReady Then
                     Dim kokYol As String = drive.Name.TrimEnd(Path.DirectorySeparatorChar)
                     hizliIstisnaKlasorleri.Add($"{kokYol}\System Volume Information")
