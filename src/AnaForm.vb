@@ -30,7 +30,7 @@ Public Class AnaForm
 
     Private ReadOnly _ozelKlasorler As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
     Private ReadOnly _bulunanDosyalarSet As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
-    Private ReadOnly _bulunanKuyrugu As New Concurrent.ConcurrentQueue(Of IO.FileInfo)
+    Private ReadOnly _bulunanKuyrugu As New Concurrent.ConcurrentQueue(Of FileInfo)
     Private _guncelTarananYol As String = String.Empty
 
     Private WithEvents _tmrUiGuncelle As New System.Windows.Forms.Timer With {.Interval = 100}
@@ -110,7 +110,7 @@ Public Class AnaForm
         Try
             ' CreateSubKey also serves reads, so the key always exists. On first run, reporting
             ' defaults to off and the update check defaults to on.
-            Using anahtar As RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(RegistryKeyPath)
+            Using anahtar As RegistryKey = Registry.CurrentUser.CreateSubKey(RegistryKeyPath)
                 If anahtar IsNot Nothing Then
                     Dim raporlaDegeri = anahtar.GetValue("Raporla", 0)
                     Dim guncellemeDegeri = anahtar.GetValue("GuncellemeKontrol", 1)
@@ -130,13 +130,13 @@ Public Class AnaForm
 
     Private Sub AyarlariRegistryeKaydet()
         Try
-            Using anahtar As RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(RegistryKeyPath)
+            Using anahtar As RegistryKey = Registry.CurrentUser.CreateSubKey(RegistryKeyPath)
                 If anahtar IsNot Nothing Then
                     anahtar.SetValue("Raporla", If(TemizlikSonrasıRaporVerToolStripMenuItem.Checked, 1, 0),
-                                     Microsoft.Win32.RegistryValueKind.DWord)
+                                     RegistryValueKind.DWord)
                     anahtar.SetValue("GuncellemeKontrol",
                                      If(AcilistaGuncellemeKontrolYapToolStripMenuItem.Checked, 1, 0),
-                                     Microsoft.Win32.RegistryValueKind.DWord)
+                                     RegistryValueKind.DWord)
                 End If
             End Using
         Catch
@@ -489,7 +489,7 @@ Public Class AnaForm
 
     Private Sub TempKlasorleriniSil()
         Try
-            Dim tempPath = IO.Path.GetTempPath()
+            Dim tempPath = Path.GetTempPath()
             Dim altKlasorler = Directory.GetDirectories(tempPath)
             ' GetDirectories returns first-level folders only. The non-recursive Delete removes
             ' only empty ones; any folder with content throws and is skipped.
@@ -721,7 +721,7 @@ Public Class AnaForm
 
         ' The empty loop body runs until TryDequeue fails, discarding entries left from a stopped
         ' scan.
-        Dim dummy As System.IO.FileInfo = Nothing
+        Dim dummy As FileInfo = Nothing
         Do
         Loop While _bulunanKuyrugu.TryDequeue(dummy)
 
@@ -741,7 +741,7 @@ Public Class AnaForm
             _ozelKlasorler.Add(cookiesPath)
         End If
         If Ayarlar.ChxBxTemp.Checked Then
-            Dim tempPath = System.IO.Path.GetTempPath().TrimEnd(Path.DirectorySeparatorChar)
+            Dim tempPath = Path.GetTempPath().TrimEnd(Path.DirectorySeparatorChar)
             sistemKlasorleri.Add(tempPath)
             _ozelKlasorler.Add(tempPath)
         End If
@@ -913,7 +913,7 @@ Public Class AnaForm
                                                dosyaYolu, FileIO.UIOption.OnlyErrorDialogs,
                                                FileIO.RecycleOption.SendToRecycleBin)
                                            Else
-                                               System.IO.File.Delete(dosyaYolu)
+                                               File.Delete(dosyaYolu)
                                            End If
                                            _silinenlerListesi.Add(dosyaYolu)
                                            basarili = True
@@ -1065,7 +1065,7 @@ Public Class AnaForm
             End If
             Return True
 
-        Catch ex As Net.Http.HttpRequestException
+        Catch ex As HttpRequestException
             If Not sessizMod Then
                 MessageBox.Show(
             "Güncelleme sunucusuna bağlanılamadı." & vbCrLf & vbCrLf &
@@ -1242,7 +1242,7 @@ Public Class AnaForm
         }
         For Each satir As DataGridViewRow In Liste.Rows
             Dim dosyaAd = satir.Cells(1).Value.ToString().ToLowerInvariant()
-            Dim uzanti = IO.Path.GetExtension(dosyaAd)
+            Dim uzanti = Path.GetExtension(dosyaAd)
             If uzanti = ".bak" Then sayilar("bak") += 1
             ' Categories overlap: a .bak file is counted both here and under "bak". A thumbs.db
             ' file is counted only under "thumbs".
